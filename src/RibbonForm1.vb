@@ -293,7 +293,7 @@ zaicha:
             End If
             If Not GetString(updata, "MD5[", "]") = MD5_1(Application.ExecutablePath).ToUpper Then
                 MessageBox.Show("您使用的软件已经被恶意捆绑！程序将自动退出，请立即删除掉本软件并对计算机进行全盘扫描！不排除您已经被恶意感染！", "小C警告，软件被恶意捆绑", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, MessageBoxOptions.ServiceNotification)
-                Me.Hide()
+                Me.Invoke(New MethodInvoker(AddressOf Me.Hide))
                 End
             End If
             tz.Caption = "程序MD5值正常"
@@ -321,7 +321,7 @@ zaicha:
             BarButtonItem1.Enabled = False
             TextBox2.Enabled = False
             Dim everyne() As String
-            everyne = Split(TextBox2.Text, vbCrLf)
+            everyne = Split(Replace(TextBox2.Text, vbCrLf, vbLf), vbLf)
             ListView1.Items.Clear()
             For i = 0 To everyne.GetUpperBound(0)
                 tz.Caption = "正在查询"
@@ -369,7 +369,7 @@ zaicha:
                 If Not paste = "" Then
                     If paste.Contains(".net") Or paste.Contains(".com") Or paste.Contains(".cn") Or paste.Contains(".org") Or paste.Contains(".cc") Or paste.Contains(".mibo") Or paste.Contains(".co") Then
                         If paste.Contains("http") Then
-                            If paste.Contains("/") Then
+                            If Replace(paste, "http://", "").Contains("/") Then
                                 If TextBox2.Text = "" Then
                                     TextBox2.Text = GetString(paste, "http://", "/")
                                     NotifyIcon1.BalloonTipText = "已成功过识别到网址:" + GetString(paste, "http://", "/")
@@ -401,8 +401,8 @@ zaicha:
                                     TextBox2.ScrollToCaret()
                                     Return
                                 End If
-                                If TextBox2.Text.Contains(GetString(paste, "http://", "/")) Then
-                                    NotifyIcon1.BalloonTipText = "此网址:" + GetString(paste, "http://", "/") + "已经添加过了,跳过添加"
+                                If TextBox2.Text.Contains(Replace(paste, "http://", "")) Then
+                                    NotifyIcon1.BalloonTipText = "此网址:" + Replace(paste, "http://", "") + "已经添加过了,跳过添加"
                                     NotifyIcon1.ShowBalloonTip(1000)
                                     Clipboard.Clear()
                                     Return
