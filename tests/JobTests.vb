@@ -49,6 +49,7 @@ Public Class JobTests
     Sub StartShowsTheNoticeAndFindsTheProgramUnchanged()
         Dim form = Start()
         Assert.Equal("欢迎使用小C网站查询工具 2.5 beta", form.yxj.Caption)
+        WaitFor(Function() form.Controls.Find("yxj", True).Single().Text = form.yxj.Caption)
         Assert.Equal(RibbonForm1.MD5_1(Application.ExecutablePath).ToUpper, Ini("MD5.ini"))
         Assert.Equal("程序MD5值正常", form.tz.Caption)
     End Sub
