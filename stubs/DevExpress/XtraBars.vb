@@ -202,13 +202,14 @@ Namespace DevExpress.XtraBars.Ribbon
                 Dim view = item.CreateView(tips)
                 Dim size = If(view.AutoSize, view.GetPreferredSize(Drawing.Size.Empty), view.Size)
                 Dim button = TryCast(item, BarButtonItem)
+                Dim large = button IsNot Nothing AndAlso button.Large
                 Do
-                    If row = Rows OrElse (button IsNot Nothing AndAlso button.Large AndAlso row > 0) Then
+                    If row = Rows OrElse (large AndAlso row > 0) Then
                         x += width + 4
                         row = 0
                         width = 0
                     End If
-                    If button IsNot Nothing AndAlso button.Large Then
+                    If large Then
                         view.Bounds = New Rectangle(x, Top0, size.Width, RowHeight * Rows)
                         row = Rows
                     Else
