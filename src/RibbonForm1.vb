@@ -47,7 +47,7 @@ Public Class RibbonForm1
     Function LobDotCn(ByVal url_Link As String, ByVal IsGb2312 As Boolean) As String
         On Error Resume Next
         Application.DoEvents()
-        Dim vResult As String
+        Dim vResult As String = ""
         Dim Mdv_XMLHTTP As Object = CreateObject("Microsoft.XMLHttp")
         Mdv_XMLHTTP.Open("GET", url_Link, False)
         Mdv_XMLHTTP.Send()
@@ -275,6 +275,7 @@ Public Class RibbonForm1
 zaicha:
             Dim updata As String = LobDotCn("http://updates.example/notice.html", True)
             If updata = "" Then
+                Threading.Thread.Sleep(3000)
                 GoTo zaicha
             End If
             yxj.Caption = GetString(updata, "Message[", "]")
@@ -365,10 +366,10 @@ zaicha:
     Private Sub 扫描剪贴板_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles 扫描剪贴板.Tick
         Try
             If BarButtonItem5.Caption.Contains("开启") Then
-                Dim paste As String = Clipboard.GetText
+                Dim paste As String = Replace(Clipboard.GetText, "https://", "http://")
                 If Not paste = "" Then
                     If paste.Contains(".net") Or paste.Contains(".com") Or paste.Contains(".cn") Or paste.Contains(".org") Or paste.Contains(".cc") Or paste.Contains(".mibo") Or paste.Contains(".co") Then
-                        If paste.Contains("http") Then
+                        If paste.Contains("http://") Then
                             If Replace(paste, "http://", "").Contains("/") Then
                                 If TextBox2.Text = "" Then
                                     TextBox2.Text = GetString(paste, "http://", "/")

@@ -70,6 +70,28 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Sub AnUnansweredNoticeIsAskedForAgainOnlyAfterAPause()
+        Dim down As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        down.Start()
+        Dim info As New ProcessStartInfo("mono", """" & Path.Combine(Folder, "C.exe") & """") With {.UseShellExecute = False}
+        info.EnvironmentVariables("http_proxy") = "http://127.0.0.1:" & CType(down.LocalEndpoint, Net.IPEndPoint).Port & "/"
+        Dim asked = 0
+        Using program = Process.Start(info)
+            Dim until = Date.Now.AddSeconds(10)
+            Do While Date.Now < until
+                If down.Pending() Then
+                    down.AcceptTcpClient().Close()
+                    asked += 1
+                End If
+                Thread.Sleep(10)
+            Loop
+            program.Kill()
+        End Using
+        down.Stop()
+        Assert.InRange(asked, 1, 5)
+    End Sub
+
+    <Fact>
     Sub QueryShowsTheDomainsFiguresAndPutsItFirstInTheList()
         Dim form = Start()
         Query(form, "http://www.a.com")
@@ -81,6 +103,7 @@ Public Class JobTests
         Query(form, "www.a.com")
         Assert.StartsWith("www.a.com,c.org,", Ini("data.ini"))
         Assert.Equal({"www.a.com", "c.org"}, Combo(form).Properties.Items.Cast(Of String)().Take(2))
+        Assert.Equal("", form.LobDotCn("http://www.baidu.com/none", True))
     End Sub
 
     <Fact>
@@ -124,11 +147,11 @@ Public Class JobTests
         WaitFor(Function() form.BarButtonItem5.Caption = "监视剪贴板:开启")
         Assert.True(form.NotifyIcon1.Visible)
         Assert.Equal("剪贴板监视系统已开启!", form.NotifyIcon1.BalloonTipText)
-        For Each address In {"http://www.a.com/x", "http://b.cn", "c.org", "http://b.cn"}
+        For Each address In {"http://www.a.com/x", "http://b.cn", "c.org", "https://d.cc/x", "http://b.cn"}
             copy(address)
             WaitFor(Function() pasted() = "")
         Next
-        Assert.Equal("www.a.com" & vbCrLf & "b.cn" & vbCrLf & "c.org", form.TextBox2.Text)
+        Assert.Equal("www.a.com" & vbCrLf & "b.cn" & vbCrLf & "c.org" & vbCrLf & "d.cc", form.TextBox2.Text)
         Assert.Equal(form.TextBox2.TextLength, form.TextBox2.SelectionStart)
         Assert.Equal("此网址:b.cn已经添加过了,跳过添加", form.NotifyIcon1.BalloonTipText)
         copy("hello world")
