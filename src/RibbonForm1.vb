@@ -87,9 +87,9 @@ Public Class RibbonForm1
                 Dim oo As String = System.IO.File.ReadAllText(Application.StartupPath + "\data.ini")
                 Dim aa() As String = Split(oo, ",")
                 If (username.Text = aa(0)) Then
-                    oo = oo.Replace(username.Text + ",", "")
+                    oo = Regex.Replace(oo, "(?<=^|,)" + Regex.Escape(username.Text) + ",", "")
                 Else
-                    oo = oo.Replace("," + username.Text, "")
+                    oo = Regex.Replace(oo, "," + Regex.Escape(username.Text) + "(?=,|$)", "")
                 End If
                 If (aa.GetLength(0) <= 1) Then
 
@@ -119,7 +119,8 @@ Public Class RibbonForm1
                 MessageBox.Show("请输入要查询的域名。", "小C提示", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, MessageBoxOptions.ServiceNotification)
                 Return
             End If
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString)
         End Try
     End Sub
     Private Sub kaishi()
@@ -220,14 +221,18 @@ Public Class RibbonForm1
                 bl.SubItems.Add(GetString(shijianshaixuan30, "找到相关结果数", "个"))
             End If
             ListView1.Items.Add(bl)
-            BarButtonItem2.Enabled = True
-            BarButtonItem1.Enabled = True
+            If TextBox2.Enabled Then
+                BarButtonItem2.Enabled = True
+                BarButtonItem1.Enabled = True
+            End If
             tz.Caption = "准备就绪"
             pd = "1"
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
-            BarButtonItem2.Enabled = True
-            BarButtonItem1.Enabled = True
+            If TextBox2.Enabled Then
+                BarButtonItem2.Enabled = True
+                BarButtonItem1.Enabled = True
+            End If
             Return
         End Try
     End Sub
@@ -283,13 +288,15 @@ zaicha:
             WebBrowser1.Navigate(GetString(updata, "Statistics URL[", "]"))
             If Not GetString(updata, "2.5[", "]") = "1" Then
                 If MessageBox.Show("发现新的版本，是否打开下载页面？", "小C提示", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2, MessageBoxOptions.ServiceNotification) = DialogResult.Yes Then
+                    Dim cishu As Integer = 0
                     Do
                         Try
                             Process.Start("http://updates.example/download.html")
                             Exit Do
                         Catch
+                            cishu += 1
                         End Try
-                    Loop
+                    Loop Until cishu = 3
                 End If
             End If
             If Not GetString(updata, "MD5[", "]") = MD5_1(Application.ExecutablePath).ToUpper Then
@@ -314,6 +321,7 @@ zaicha:
                 Return
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.ToString)
         End Try
     End Sub
     Private Sub duoge()
