@@ -84,31 +84,31 @@ Public Class RibbonForm1
                 If Not System.IO.File.Exists(Application.StartupPath + "\data.ini") Then
                     My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\data.ini", ",", False)
                 End If
-                Dim oo As String = System.IO.File.ReadAllText(Application.StartupPath + "\data.ini")
-                Dim aa() As String = Split(oo, ",")
-                If (username.Text = aa(0)) Then
-                    oo = Regex.Replace(oo, "(?<=^|,)" + Regex.Escape(username.Text) + ",", "")
+                Dim history As String = System.IO.File.ReadAllText(Application.StartupPath + "\data.ini")
+                Dim historyDomains() As String = Split(history, ",")
+                If (username.Text = historyDomains(0)) Then
+                    history = Regex.Replace(history, "(?<=^|,)" + Regex.Escape(username.Text) + ",", "")
                 Else
-                    oo = Regex.Replace(oo, "," + Regex.Escape(username.Text) + "(?=,|$)", "")
+                    history = Regex.Replace(history, "," + Regex.Escape(username.Text) + "(?=,|$)", "")
                 End If
-                If (aa.GetLength(0) <= 1) Then
+                If (historyDomains.GetLength(0) <= 1) Then
 
                 Else
-                    My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\data.ini", oo, False)
+                    My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\data.ini", history, False)
                 End If
                 My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\web.ini", username.Text, False)
                 If Not System.IO.File.Exists(Application.StartupPath + "\data.ini") Then
                     My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\data.ini", username.Text, False)
                 Else
-                    Dim ddd As String = System.IO.File.ReadAllText(Application.StartupPath + "\data.ini")
-                    Dim ff() As String = Split(ddd, ",")
-                    For i = 0 To ff.GetUpperBound(0)
-                        If ff(i) = username.Text Then
+                    Dim savedHistory As String = System.IO.File.ReadAllText(Application.StartupPath + "\data.ini")
+                    Dim savedDomains() As String = Split(savedHistory, ",")
+                    For i = 0 To savedDomains.GetUpperBound(0)
+                        If savedDomains(i) = username.Text Then
                             Return
                         End If
                     Next
-                    Dim pp As String = System.IO.File.ReadAllText(Application.StartupPath + "\data.ini")
-                    My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\data.ini", username.Text + "," + pp, False)
+                    Dim oldHistory As String = System.IO.File.ReadAllText(Application.StartupPath + "\data.ini")
+                    My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\data.ini", username.Text + "," + oldHistory, False)
                 End If
                 ListView1.Items.Clear()
                 RibbonForm1_Load(e, e)
@@ -129,27 +129,27 @@ Public Class RibbonForm1
             BarButtonItem2.Enabled = False
             BarButtonItem1.Enabled = False
             tz.Caption = "正在查询:" + wzming + "-PR值..."
-            Dim aaa As String = GET_SITE_DATA("http://www.aizhan.com/ajaxAction/getpr.php?domain=" & wzming & "/", "http://www.aizhan.com/", "*/*", "Mozilla/4.0 (compatible; MSIE 8.0; Windows NT 6.0)", True, New CookieContainer)
-            Dim bl As New ListViewItem
-            bl.Text = wzming
-            If GetString(aaa, "pr/pr", ".gif") = "-1" Then
-                bl.SubItems.Add("0")
+            Dim prPage As String = GET_SITE_DATA("http://www.aizhan.com/ajaxAction/getpr.php?domain=" & wzming & "/", "http://www.aizhan.com/", "*/*", "Mozilla/4.0 (compatible; MSIE 8.0; Windows NT 6.0)", True, New CookieContainer)
+            Dim row As New ListViewItem
+            row.Text = wzming
+            If GetString(prPage, "pr/pr", ".gif") = "-1" Then
+                row.SubItems.Add("0")
             Else
-                bl.SubItems.Add(GetString(aaa, "pr/pr", ".gif").Replace("n\/a", "获取失败"))
+                row.SubItems.Add(GetString(prPage, "pr/pr", ".gif").Replace("n\/a", "获取失败"))
             End If
             tz.Caption = "正在查询:" + wzming + "-百度权重值..."
-            Dim aaa2 As String = GET_SITE_DATA("http://www.aizhan.com/getbr.php?url=" & wzming, "http://baidu.com/", "*/*", "Mozilla/4.0 (compatible; MSIE 8.0; Windows NT 6.0)", True, New CookieContainer)
-            bl.SubItems.Add(GetString(aaa2, "/10"">", "<").Replace("n\/a", "获取失败"))
+            Dim weightPage As String = GET_SITE_DATA("http://www.aizhan.com/getbr.php?url=" & wzming, "http://baidu.com/", "*/*", "Mozilla/4.0 (compatible; MSIE 8.0; Windows NT 6.0)", True, New CookieContainer)
+            row.SubItems.Add(GetString(weightPage, "/10"">", "<").Replace("n\/a", "获取失败"))
             tz.Caption = "正在查询:" + wzming + "-百度快照日期..."
-            Dim aaa3 As String = GET_SITE_DATA("http://www.baidu.com/s?wd=http://" & wzming, "http://baidu.com/", "*/*", "Mozilla/4.0 (compatible; MSIE 8.0; Windows NT 6.0)", True, New CookieContainer)
-            TextBox1.Text = aaa3
-            If GetString(aaa3, "<b>" + wzming, "</span>").Contains("-") Then
-                aaa3 = GetString(aaa3, "<b>" + wzming, "</span>")
-                aaa3 = Regex.Replace(aaa3, "\.[\s\S]+?/", "")
-                aaa3 = Regex.Replace(aaa3, "<[\s\S]+?>", "")
-                bl.SubItems.Add(aaa3.Replace("/", "").Replace(" ", ""))
+            Dim snapshotPage As String = GET_SITE_DATA("http://www.baidu.com/s?wd=http://" & wzming, "http://baidu.com/", "*/*", "Mozilla/4.0 (compatible; MSIE 8.0; Windows NT 6.0)", True, New CookieContainer)
+            TextBox1.Text = snapshotPage
+            If GetString(snapshotPage, "<b>" + wzming, "</span>").Contains("-") Then
+                snapshotPage = GetString(snapshotPage, "<b>" + wzming, "</span>")
+                snapshotPage = Regex.Replace(snapshotPage, "\.[\s\S]+?/", "")
+                snapshotPage = Regex.Replace(snapshotPage, "<[\s\S]+?>", "")
+                row.SubItems.Add(snapshotPage.Replace("/", "").Replace(" ", ""))
             Else
-                bl.SubItems.Add("快照查询失败")
+                row.SubItems.Add("快照查询失败")
             End If
             tz.Caption = "正在查询:" + wzming + "-百度快照收录、反向链接..."
             Dim baiducc1 As String = LobDotCn("http://www.baidu.com/s?wd=site:" & wzming, True)
@@ -162,7 +162,7 @@ Public Class RibbonForm1
             If baiducc2 = "" Then
                 baiducc2 = "没有收录"
             End If
-            bl.SubItems.Add(baiducc1 & "/" & baiducc2)
+            row.SubItems.Add(baiducc1 & "/" & baiducc2)
             tz.Caption = "正在查询:" + wzming + "-谷歌快照收录、反向链接..."
             Dim gugecc1 As String = LobDotCn("http://www.google.com.hk/search?hl=zh-CN&q=site:" & wzming, False)
             Dim gugecc2 As String = LobDotCn("http://www.google.com.hk/search?hl=zh-CN&q=link:" & wzming, False)
@@ -174,7 +174,7 @@ Public Class RibbonForm1
             If gugecc2 = "" Then
                 gugecc2 = "没有收录"
             End If
-            bl.SubItems.Add(gugecc1 & "/" & gugecc2)
+            row.SubItems.Add(gugecc1 & "/" & gugecc2)
             tz.Caption = "正在查询:" + wzming + "-雅虎快照收录、反向链接..."
             Dim yahoocc1 As String = LobDotCn("http://sitemap.cn.yahoo.com/search?bwm=p&p=" & wzming, False)
             Dim yahoocc2 As String = LobDotCn("http://sitemap.cn.yahoo.com/search?bwm=i&p=" & wzming, False)
@@ -186,7 +186,7 @@ Public Class RibbonForm1
             If yahoocc2 = "" Then
                 yahoocc2 = "没有收录"
             End If
-            bl.SubItems.Add(yahoocc1 & "/" & yahoocc2)
+            row.SubItems.Add(yahoocc1 & "/" & yahoocc2)
             tz.Caption = "正在查询:" + wzming + "-搜搜快照收录、反向链接..."
             Dim sosocc1 As String = LobDotCn("http://www.soso.com/q?w=site:" & wzming, True)
             Dim sosocc2 As String = LobDotCn("http://www.soso.com/q?pid=s.idx&w=link:" & wzming, True)
@@ -198,7 +198,7 @@ Public Class RibbonForm1
             If sosocc2 = "" Then
                 sosocc2 = "没有收录"
             End If
-            bl.SubItems.Add(sosocc1 & "/" & sosocc2)
+            row.SubItems.Add(sosocc1 & "/" & sosocc2)
             tz.Caption = "正在查询:" + wzming + "-百度24小时收录..."
             Dim shijianshaixuan3 As String = LobDotCn("http://www.baidu.com/s?wd=site:" & wzming & "&tn=baiduadv&lm=1", True)
             tz.Caption = "正在查询:" + wzming + "-百度一周收录..."
@@ -206,21 +206,21 @@ Public Class RibbonForm1
             tz.Caption = "正在查询:" + wzming + "-百度一月收录..."
             Dim shijianshaixuan30 As String = LobDotCn("http://www.baidu.com/s?wd=site:" & wzming & "&tn=baiduadv&lm=30", True)
             If shijianshaixuan3.Contains("看看输入的文字是否有误") Then
-                bl.SubItems.Add("没有收录")
+                row.SubItems.Add("没有收录")
             Else
-                bl.SubItems.Add(GetString(shijianshaixuan3, "找到相关结果数", "个"))
+                row.SubItems.Add(GetString(shijianshaixuan3, "找到相关结果数", "个"))
             End If
             If shijianshaixuan7.Contains("看看输入的文字是否有误") Then
-                bl.SubItems.Add("没有收录")
+                row.SubItems.Add("没有收录")
             Else
-                bl.SubItems.Add(GetString(shijianshaixuan7, "找到相关结果数", "个"))
+                row.SubItems.Add(GetString(shijianshaixuan7, "找到相关结果数", "个"))
             End If
             If shijianshaixuan30.Contains("看看输入的文字是否有误") Then
-                bl.SubItems.Add("没有收录")
+                row.SubItems.Add("没有收录")
             Else
-                bl.SubItems.Add(GetString(shijianshaixuan30, "找到相关结果数", "个"))
+                row.SubItems.Add(GetString(shijianshaixuan30, "找到相关结果数", "个"))
             End If
-            ListView1.Items.Add(bl)
+            ListView1.Items.Add(row)
             If TextBox2.Enabled Then
                 BarButtonItem2.Enabled = True
                 BarButtonItem1.Enabled = True
@@ -278,15 +278,15 @@ Public Class RibbonForm1
             tz.Caption = "正在验证程序是否被捆绑,正在查询更新..."
             My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\MD5.ini", MD5_1(Application.ExecutablePath).ToUpper, False)
 zaicha:
-            Dim updata As String = LobDotCn("http://updates.example/notice.html", True)
-            If updata = "" Then
+            Dim notice As String = LobDotCn("http://updates.example/notice.html", True)
+            If notice = "" Then
                 Threading.Thread.Sleep(3000)
                 GoTo zaicha
             End If
-            yxj.Caption = GetString(updata, "Message[", "]")
-            MessageBox.Show(GetString(updata, "data[", "]").Replace("AAA", vbCrLf).Replace("&nbsp;", " "), GetString(updata, "title[", "]"), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.ServiceNotification)
-            WebBrowser1.Navigate(GetString(updata, "Statistics URL[", "]"))
-            If Not GetString(updata, "2.5[", "]") = "1" Then
+            yxj.Caption = GetString(notice, "Message[", "]")
+            MessageBox.Show(GetString(notice, "data[", "]").Replace("AAA", vbCrLf).Replace("&nbsp;", " "), GetString(notice, "title[", "]"), MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.ServiceNotification)
+            WebBrowser1.Navigate(GetString(notice, "Statistics URL[", "]"))
+            If Not GetString(notice, "2.5[", "]") = "1" Then
                 If MessageBox.Show("发现新的版本，是否打开下载页面？", "小C提示", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2, MessageBoxOptions.ServiceNotification) = DialogResult.Yes Then
                     Dim cishu As Integer = 0
                     Do
@@ -299,7 +299,7 @@ zaicha:
                     Loop Until cishu = 3
                 End If
             End If
-            If Not GetString(updata, "MD5[", "]") = MD5_1(Application.ExecutablePath).ToUpper Then
+            If Not GetString(notice, "MD5[", "]") = MD5_1(Application.ExecutablePath).ToUpper Then
                 MessageBox.Show("您使用的软件已经被恶意捆绑！程序将自动退出，请立即删除掉本软件并对计算机进行全盘扫描！不排除您已经被恶意感染！", "小C警告，软件被恶意捆绑", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, MessageBoxOptions.ServiceNotification)
                 Me.Invoke(New MethodInvoker(AddressOf Me.Hide))
                 End
@@ -329,12 +329,12 @@ zaicha:
             BarButtonItem2.Enabled = False
             BarButtonItem1.Enabled = False
             TextBox2.Enabled = False
-            Dim everyne() As String
-            everyne = Split(Replace(TextBox2.Text, vbCrLf, vbLf), vbLf)
+            Dim lines() As String
+            lines = Split(Replace(TextBox2.Text, vbCrLf, vbLf), vbLf)
             ListView1.Items.Clear()
-            For i = 0 To everyne.GetUpperBound(0)
+            For i = 0 To lines.GetUpperBound(0)
                 tz.Caption = "正在查询"
-                url = everyne(i)
+                url = lines(i)
                 kaishi()
             Next
             BarButtonItem1.Enabled = True
