@@ -52,11 +52,9 @@ Public Class RibbonForm1
         Mdv_XMLHTTP.Open("GET", url_Link, False)
         Mdv_XMLHTTP.Send()
         If IsGb2312 Then
-            Dim ResponseBody As Object = Mdv_XMLHTTP.ResponseBody
-            vResult = Encoding.Default.GetString(CType(ResponseBody, Byte()))
+            vResult = Encoding.Default.GetString(CType(Mdv_XMLHTTP.ResponseBody, Byte()))
         Else
-            Dim ResponseText As Object = Mdv_XMLHTTP.ResponseText
-            vResult = ResponseText.ToString()
+            vResult = Mdv_XMLHTTP.ResponseText.ToString()
         End If
         Mdv_XMLHTTP = Nothing
         Return vResult
@@ -353,8 +351,7 @@ zaicha:
             openf.Filter = "数据文件(*.xc)|*.xc"
             dr = openf.ShowDialog
             If dr = DialogResult.OK Then
-                Dim txt As String = openf.FileName
-                TextBox2.Text = System.IO.File.ReadAllText(txt.Substring(0, txt.Length))
+                TextBox2.Text = System.IO.File.ReadAllText(openf.FileName)
             End If
         Catch
         End Try
@@ -366,7 +363,7 @@ zaicha:
             saveF.Filter = "数据文件(*.xc)|*.xc"
             dr = saveF.ShowDialog
             If dr = DialogResult.OK Then
-               My.Computer.FileSystem.WriteAllText(saveF.FileName.Substring(0, saveF.FileName.Length), TextBox2.Text, False)
+                My.Computer.FileSystem.WriteAllText(saveF.FileName, TextBox2.Text, False)
             End If
         Catch
         End Try
