@@ -1,11 +1,8 @@
 Imports System.Text.RegularExpressions
 Imports System.Net
-Imports System.Net.Sockets
 Imports System.IO
 Imports System.Security.Cryptography
-Imports System.IO.MemoryStream
 Imports System.Text
-Imports System.Text.Encoding
 Imports System.Diagnostics
 
 Public Class RibbonForm1
